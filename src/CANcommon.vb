@@ -144,4 +144,43 @@ Module CANcommon
 
         TransmitSingleCANmessageExtended()
     End Sub
+
+    'profile broadcast being received from the CANbridge
+    Private BAMdata(255 * 7) As Byte
+    Private BAMpacketTotal As Integer
+    Private BAMinProgress As Boolean
+
+    ''' <summary>
+    ''' Receives the broadcast that the module sends in reply to RequestConfigFromCANbridge, in the
+    ''' layout DownLoadConfigToCANbridge sends: an announce frame for PGN FFF0, then numbered data
+    ''' frames of 7 bytes. Bytes 0 to 167 are column 0 of profileEE and bytes 168 to 335 column 1.
+    ''' </summary>
+    Sub CheckBAMmessages()
+        Dim i As Integer
+
+        If (CANrxPGN And &HFF00) = &HEC00 And CANrxData(0) = &H20 And CANrxData(5) = &HF0 And CANrxData(6) = &HFF And CANrxData(7) = 0 Then
+            BAMpacketTotal = CANrxData(3)
+            BAMinProgress = True
+        ElseIf (CANrxPGN And &HFF00) = &HEB00 And BAMinProgress Then
+            If CANrxData(0) >= 1 And CANrxData(0) <= BAMpacketTotal Then
+                For i = 1 To 7
+                    BAMdata((CANrxData(0) - 1) * 7 + i - 1) = CANrxData(i)
+                Next
+            End If
+            If CANrxData(0) = BAMpacketTotal Then
+                BAMinProgress = False
+                For i = 0 To EE_PROFILE_LENGTH - 1
+                    profileEE(i, 0) = BAMdata(i)
+                    profileEE(i, 1) = BAMdata(i + EE_PROFILE_LENGTH)
+                Next
+                ConfigRXd = True
+                With FormMain
+                    .TimerTimeout.Enabled = False
+                    .LabelStatus.Text = "Upload from CANbridge complete."
+                    .ButtonUpLoadFromCANbridge.Enabled = True
+                    .UpdateConfigDisplay()
+                End With
+            End If
+        End If
+    End Sub
 End Module

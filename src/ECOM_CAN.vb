@@ -405,9 +405,7 @@ Module ECOM_CAN
 
             Call CloseDeviceSearch(SearchHandle)
             If ECOMcount <> 0 Then
-                ' The last serial number is kept under a different application name from the baud
-                ' rate. This read and the save below must use the same name.
-                ECOMlastDevice = GetSetting("CANsuite V6", "Settings", "ECOM Serial Number", "")
+                ECOMlastDevice = GetSetting("CANbridge config", "Settings", "ECOM Serial Number", "")
                 If .ComboBoxECOMselect.Items.Contains(ECOMlastDevice) Then
                     .ComboBoxECOMselect.SelectedIndex = .ComboBoxECOMselect.Items.IndexOf(ECOMlastDevice)
                     SelectedECOMserialNumber = Val(ECOMlastDevice)
@@ -416,7 +414,7 @@ Module ECOM_CAN
                     ' and saved in its place. With no adapters at all, SelectedECOMserialNumber
                     ' keeps its old value.
                     .ComboBoxECOMselect.SelectedIndex = 0
-                    Call SaveSetting("CANsuite V6", "Settings", "ECOM Serial Number", .ComboBoxECOMselect.SelectedItem)
+                    Call SaveSetting("CANbridge config", "Settings", "ECOM Serial Number", .ComboBoxECOMselect.SelectedItem)
                     SelectedECOMserialNumber = Val(.ComboBoxECOMselect.SelectedItem)
                 End If
             End If

@@ -149,6 +149,7 @@ Public Class FormCOMS
             SaveSetting("CANbridge config", "Settings", "ECOM Serial Number", ComboBoxECOMselect.Text)
             SaveSetting("CANbridge config", "Settings", "CAN Baud Rate", ComboBoxEcomCANbaudRate.Text)
             InterfaceType = "ECOM"
+            SelectedECOMserialNumber = Val(ComboBoxECOMselect.Text)
         Else
             SaveSetting("CANbridge config", "Settings", "Interface Type", "Zaldaren UK")
             ' The text box is saved, not the list. It follows the list selection but can also be

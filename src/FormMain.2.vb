@@ -251,6 +251,28 @@ Partial Public Class FormMain
     End Sub
 
 
+    ''' <summary>
+    ''' The profile of a new module: termination on, the first baud rate, all messages in both
+    ''' directions, and every J1939 and NMEA 2000 entry unused (PGN and SA bytes 255, flags 0).
+    ''' </summary>
+    Sub SetDefaultProfile()
+        Dim i As Integer
+        Dim j As Integer
+
+        For j = 0 To 1
+            For i = 0 To 7
+                profileEE(i, j) = 0
+            Next i
+            For i = 8 To EE_PROFILE_LENGTH - 1 Step 5
+                profileEE(i, j) = 255
+                profileEE(i + 1, j) = 255
+                profileEE(i + 2, j) = 255
+                profileEE(i + 3, j) = 255
+                profileEE(i + 4, j) = 0
+            Next i
+        Next j
+    End Sub
+
     Private Sub ButtonDownLoadToCANbridge_Click(sender As Object, e As EventArgs) Handles ButtonDownLoadToCANbridge.Click
         ButtonDownLoadToCANbridge.Enabled = False
         LabelStatus.Text = "Downloading to CANbridge..."

@@ -41,7 +41,7 @@ Partial Public Class FormMain
             AddHandler var.Click, AddressOf RadioButtonCAN1to2J1939accept_click
         Next var
 
-        RadioButtonCAN1to2J1939reject = New RadioButton() {RadioButton39, RadioButton37, RadioButton41, RadioButton43, RadioButton45, RadioButton47, RadioButton49, RadioButton51, RadioButton56, RadioButton58, RadioButton60, RadioButton62, RadioButton64, RadioButton66, RadioButton68, RadioButton72}
+        RadioButtonCAN1to2J1939reject = New RadioButton() {RadioButton39, RadioButton37, RadioButton41, RadioButton43, RadioButton45, RadioButton47, RadioButton49, RadioButton51, RadioButton56, RadioButton58, RadioButton60, RadioButton62, RadioButton64, RadioButton66, RadioButton68, RadioButton70}
 
         For Each var As RadioButton In RadioButtonCAN1to2J1939reject
             AddHandler var.Click, AddressOf RadioButtonCAN1to2J1939reject_click
@@ -53,7 +53,7 @@ Partial Public Class FormMain
             AddHandler var.TextChanged, AddressOf TextBoxCAN1to2NMEaSA_text_changed
         Next var
 
-        TextBoxCAN1to2NMEaPGN = New TextBox() {TextBox143, TextBox141, TextBox139, TextBox137, TextBox135, TextBox133, TextBox131, TextBox129, TextBox127, TextBox125, TextBox123, TextBox121, TextBox118, TextBox117, TextBox115, TextBox113}
+        TextBoxCAN1to2NMEaPGN = New TextBox() {TextBox143, TextBox141, TextBox139, TextBox137, TextBox135, TextBox133, TextBox131, TextBox129, TextBox127, TextBox125, TextBox123, TextBox121, TextBox119, TextBox117, TextBox115, TextBox113}
 
         For Each var As TextBox In TextBoxCAN1to2NMEaPGN
             AddHandler var.TextChanged, AddressOf TextBoxCAN1to2NMEaPGN_text_changed
@@ -189,6 +189,7 @@ Partial Public Class FormMain
         If GetSetting("CANbridge config", "Settings", "Interface Type", "NONE SET") = "ECOM" Then
             LabelHardwareInterface.Text = "Interface: ECOM Ser No. " & GetSetting("CANbridge config", "Settings", "ECOM Serial Number", "")
             InterfaceType = "ECOM"
+            SelectedECOMserialNumber = Val(GetSetting("CANbridge config", "Settings", "ECOM Serial Number", ""))
         ElseIf GetSetting("CANbridge config", "Settings", "Interface Type", "NONE SET") = "Zaldaren UK" Then
             LabelHardwareInterface.Text = "Interface: Zaldaren UK" & " on " & GetSetting("CANbridge config", "Settings", "USB Com Port", "--")
             InterfaceType = "ZaldarenUK"
@@ -244,8 +245,10 @@ Partial Public Class FormMain
         TimerDiag.Enabled = True
         Application.DoEvents()
 
-        ' Runs last, after the default profile and the grid are in place.
+        ' Runs after the default profile and the grid are in place.
         UpdateConfigDisplay()
+
+        AutoDetectLastUsedDongle()
     End Sub
 
     Private Sub CommunicationsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CommunicationsToolStripMenuItem.Click
@@ -283,7 +286,7 @@ Partial Public Class FormMain
                 ' is already open skips the probe and counts as found.
                 With SerialPort1
                     If .IsOpen = False Then
-                        .PortName = GetSetting("CANsuite V6", "Settings", "USB Com Port", "COM1")
+                        .PortName = GetSetting("CANbridge config", "Settings", "USB Com Port", "COM1")
                         ' The port is opened, held for 500 ms and closed again only to prove it
                         ' exists; it is left closed.
                         .Open()
