@@ -8,14 +8,16 @@ Public Class MainWindowTests
         StartMain().Dispose()
         Dim seen As New List(Of String)
         Dim timer As New Timer With {.Interval = 100}
+        Dim ticks = 0
         AddHandler timer.Tick, Sub()
+                                   ticks += 1
                                    Dim started = Application.OpenForms.OfType(Of FormMain).FirstOrDefault()
-                                   If started Is Nothing OrElse Not started.ButtonOpenCOMS.Enabled Then Return
+                                   If started Is Nothing OrElse (Not started.ButtonOpenCOMS.Enabled AndAlso ticks < 100) Then Return
                                    timer.Stop()
                                    With started
                                        seen.AddRange({ .CheckBoxCANterm1.Checked, .CheckBoxCANterm2.Checked, .ComboBoxBaud1.Text, .ComboBoxBaud2.Text,
                                                        .ComboBox66.Text, .ComboBox65.Text, .GroupBox77.Visible, .TextBox82.Text, .TextBox81.Text,
-                                                       .RadioButton39.Checked, .TextBox143.Text, .LabelHardwareInterface.Text})
+                                                       .RadioButton39.Checked, .TextBox143.Text, .LabelHardwareInterface.Text, .ButtonOpenCOMS.Enabled})
                                        .Close()
                                    End With
                                End Sub
@@ -24,7 +26,7 @@ Public Class MainWindowTests
         timer.Dispose()
 
         Assert.Equal({"True", "True", "250K", "250K", "All CAN messages", "All CAN messages", "False", "", "", "True", "",
-                      "Interface: None Selected"}, seen)
+                      "Interface: None Selected", "True"}, seen)
         Assert.Equal({0, 255, 255, 255, 255, 0}, {profileEE(7, 1), profileEE(8, 0), profileEE(11, 0), profileEE(88, 1), profileEE(166, 1), profileEE(167, 1)})
     End Sub
 

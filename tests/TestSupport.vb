@@ -11,6 +11,17 @@ Module Ui
     ''' <summary>Texts of the message boxes that the program showed and the timer closed.</summary>
     Public Messages As New List(Of String)
 
+    ''' <summary>The file name that file dialogs are answered with; Nothing cancels them.</summary>
+    Private FileAnswer As String
+    Private ReadOnly DialogTimer As New Timer With {.Interval = 200}
+
+    Sub New()
+        ' the ECOM stand-in's attached adapters, read at its first call
+        Environment.SetEnvironmentVariable("ECOMSTUB_SERIALS", "1001, 1002")
+        AddHandler DialogTimer.Tick, AddressOf AnswerDialogs
+        DialogTimer.Start()
+    End Sub
+
     ''' <summary>
     ''' Closes every window, clears the program's saved settings and COMS, and shows a new main
     ''' window, whose Load runs as at the program's start.
@@ -20,6 +31,7 @@ Module Ui
             f.Dispose()
         Next
         If COMstatus Then CloseCANcoms()
+        SelectedECOMserialNumber = 0
         For Each app In {"CANbridge config", "CANbridge"}
             Try
                 DeleteSetting(app)
@@ -49,22 +61,21 @@ Module Ui
         Return True
     End Function
 
-    ''' <summary>
-    ''' Runs the action while a timer answers each file dialog with the file name and closes each
-    ''' message box, keeping its text in Messages.
-    ''' </summary>
+    ''' <summary>Runs the action with each file dialog answered by the file name.</summary>
     Sub WithDialogs(fileName As String, action As Action)
-        Dim timer As New Timer With {.Interval = 200}
-        AddHandler timer.Tick, Sub() AnswerDialogs(fileName)
-        timer.Start()
+        FileAnswer = fileName
         Try
             action()
         Finally
-            timer.Dispose()
+            FileAnswer = Nothing
         End Try
     End Sub
 
-    Private Sub AnswerDialogs(fileName As String)
+    ''' <summary>
+    ''' Ticks all along: closes each message box, keeping its text in Messages, and answers or
+    ''' cancels each file dialog.
+    ''' </summary>
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         Const Hidden = BindingFlags.NonPublic Or BindingFlags.Instance
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             Select Case f.GetType().Name
@@ -73,8 +84,10 @@ Module Ui
                     f.Close()
                 Case "DialogForm"
                     Dim dialog = f.GetType().GetField("owner", Hidden).GetValue(f)
-                    If TypeOf dialog Is FileDialog Then
-                        CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dialog), ComboBox).Text = fileName
+                    If FileAnswer Is Nothing OrElse Not TypeOf dialog Is FileDialog Then
+                        f.Close()
+                    Else
+                        CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dialog), ComboBox).Text = FileAnswer
                         CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dialog), Button).PerformClick()
                     End If
             End Select
