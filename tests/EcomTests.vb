@@ -104,10 +104,13 @@ Public Class EcomTests
         main.ButtonOpenCOMS.PerformClick()
         main.TimerTimeout.Interval = 300
         COMstatus = False       ' frames are no longer fetched, as when nothing answers
-        main.ButtonUpLoadFromCANbridge.PerformClick()
-        Assert.True(WaitFor(Function() main.ButtonUpLoadFromCANbridge.Enabled))
-        Assert.Equal("Upload from CANbridge timeout!", main.LabelStatus.Text)
-        COMstatus = True
+        Try
+            main.ButtonUpLoadFromCANbridge.PerformClick()
+            Assert.True(WaitFor(Function() main.ButtonUpLoadFromCANbridge.Enabled))
+            Assert.Equal("Upload from CANbridge timeout!", main.LabelStatus.Text)
+        Finally
+            COMstatus = True
+        End Try
     End Sub
 
     <Fact>
