@@ -118,6 +118,7 @@ Public Class EcomTests
         Dim program = Path.GetTempFileName()
         Environment.SetEnvironmentVariable("ECOMSTUB_PROGRAM", program)
         Dim bootLoader = StartBootLoader()
+        Application.OpenForms.OfType(Of FormMain).Single().ButtonOpenCOMS.PerformClick()
         bootLoader.ButtondownLoad.PerformClick()
         Environment.SetEnvironmentVariable("ECOMSTUB_PROGRAM", Nothing)
 
@@ -126,8 +127,8 @@ Public Class EcomTests
         Assert.Equal("Complete", bootLoader.LabelSwitchOn.Text)
         Assert.Contains("Packet total:  4", bootLoader.RichTextBoxStatus.Text)
         Assert.True(DownLoadSuccess)
-        Assert.False(COMstatus)
         Assert.False(InProgramMode)
+        Assert.True(COMstatus)      ' open before, so opened again
     End Sub
 
     <Fact>
@@ -147,16 +148,19 @@ Public Class EcomTests
         Assert.False(DownLoadSuccess)
         Assert.True(File.ReadAllLines(program).Length < 4)
         Assert.True(bootLoader.ButtondownLoad.Enabled)
+        Assert.False(COMstatus)
     End Sub
 
-    ''' <summary>Shows the firmware update screen with a small hex file of this test's own chosen.</summary>
+    ''' <summary>Shows the firmware update screen and chooses a small hex file of this test's own.</summary>
     Private Function StartBootLoader() As FormBootLoader
         Dim hex = Path.GetTempFileName()
         File.WriteAllLines(hex, {";PIC24FJ128GA406", ":020000040000FA", ":10000000000102030405060708090A0B0C0D0E0F78", ":0400100010111213A6", ":00000001FF"})
         Dim main = StartMain({"Interface Type", "ECOM", "ECOM Serial Number", " 1001"})
-        SaveSetting("CANbridge", "Settings", "Download File", hex)
         main.FirmwareUpdateToolStripMenuItem.PerformClick()
-        Return Application.OpenForms.OfType(Of FormBootLoader).Single()
+        Dim bootLoader = Application.OpenForms.OfType(Of FormBootLoader).Single()
+        WithDialogs(hex, Sub() bootLoader.ButtonselectDownLoadFile.PerformClick())
+        Assert.Equal("Current File: " & hex, bootLoader.LabelCurrentFile.Text)
+        Return bootLoader
     End Function
 
     Private Function Setting(key As String) As String
