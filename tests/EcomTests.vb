@@ -1,5 +1,3 @@
-Imports CANbridge_configurator
-
 ''' <summary>The jobs that run through the ECOM adapter, with the stand-in in stubs/.</summary>
 Public Class EcomTests
 

@@ -1,5 +1,3 @@
-Imports CANbridge_configurator
-
 ''' <summary>The main window's jobs: start, bus settings, data flow, filters, .cfg files, map, upload.</summary>
 Public Class MainWindowTests
 

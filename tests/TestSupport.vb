@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports CANbridge_configurator
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -76,7 +73,7 @@ Module Ui
     ''' cancels each file dialog.
     ''' </summary>
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
-        Const Hidden = BindingFlags.NonPublic Or BindingFlags.Instance
+        Const Hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             Select Case f.GetType().Name
                 Case "MessageBoxForm"

@@ -1,5 +1,3 @@
-Imports CANbridge_configurator
-
 ''' <summary>
 ''' The Zaldaren UK dongle's receiving side, which needs no port: packets decoded into the receive
 ''' FIFO and passed on from it to the program.
