@@ -155,6 +155,7 @@ Start:  MsgBox("Error opening " & GetSetting("CANbridge config", "Settings", "US
 
         'read in the rx data
         tempBytesToRead = ThisPort.BytesToRead
+        ReDim RXtemp(tempBytesToRead - 1)
         If tempBytesToRead > 0 Then ThisPort.Read(RXtemp, 0, tempBytesToRead)
 
         'set the threshold back to the normal packet length
