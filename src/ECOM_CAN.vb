@@ -144,6 +144,7 @@ Module ECOM_CAN
                 ECOMhandle = CANOpen(SelectedECOMserialNumber, CAN_BAUD_1MB, CANerrorCode)
             Case Else
                 MsgBox("Invalid baud rate " & CANbaudRate)
+                ECOMhandle = 0
         End Select
         ' A zero handle means the open failed. COMstatus is set, and the adapter switched to
         ' asynchronous mode, only on success.
@@ -168,7 +169,7 @@ Module ECOM_CAN
             COMstatus = False
         End If
         If CANlogEnable Then
-            Using writer As StreamWriter = File.AppendText("C:\log.txt")
+            Using writer As StreamWriter = File.AppendText("C:\1\log.txt")
                 writer.WriteLine("Port Closed")
             End Using
         End If
@@ -274,7 +275,7 @@ Module ECOM_CAN
             For I = 1 To ECOMdata.CANtxDatalength
                 ECOMlog = ECOMlog & DecToHex2(CANtxData(I - 1)) & " "
             Next
-            Using writer As StreamWriter = File.AppendText("C:\log.txt")
+            Using writer As StreamWriter = File.AppendText("C:\1\log.txt")
                 writer.WriteLine("TX " & Format(TXlogCount, "000000") & "  " & ECOMlog)
             End Using
         End If

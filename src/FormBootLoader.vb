@@ -13,8 +13,8 @@ Public Class FormBootLoader
 
         ButtonselectDownLoadFile.Enabled = False
 
-        ' Opens at the last saved file path, or c:\ when none is stored.
-        OpenFileDialog1.InitialDirectory = GetSetting("CANbridge", "Settings", "Download File", "c:\")
+        ' Opens in the folder of the last saved file, or at the dialog's own start when none is stored.
+        OpenFileDialog1.InitialDirectory = System.IO.Path.GetDirectoryName(GetSetting("CANbridge", "Settings", "Download File", "c:\"))
 
         OpenFileDialog1.Filter = "Hex files (*.hex)|*.hex"
         OpenFileDialog1.FilterIndex = 2

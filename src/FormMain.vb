@@ -208,19 +208,19 @@ Partial Public Class FormMain
             .Columns.Clear()
 
             Dim AddColumn1 As New DataGridViewTextBoxColumn
-            AddColumn1.SortMode = DataGridViewColumnSortMode.Automatic
+            AddColumn1.SortMode = DataGridViewColumnSortMode.NotSortable
             AddColumn1.HeaderText = "Address"
             AddColumn1.Name = "Address"
             AddColumn1.Width = 60
             DataGridView1.Columns.Add(AddColumn1)
             Dim AddColumn2 As New DataGridViewTextBoxColumn
-            AddColumn2.SortMode = DataGridViewColumnSortMode.Automatic
+            AddColumn2.SortMode = DataGridViewColumnSortMode.NotSortable
             AddColumn2.HeaderText = "Data (Hex)"
             AddColumn2.Name = "DataHex"
             AddColumn2.Width = 60
             DataGridView1.Columns.Add(AddColumn2)
             Dim AddColumn3 As New DataGridViewTextBoxColumn
-            AddColumn3.SortMode = DataGridViewColumnSortMode.Automatic
+            AddColumn3.SortMode = DataGridViewColumnSortMode.NotSortable
             AddColumn3.HeaderText = "Data (Bin)"
             AddColumn3.Name = "DataHex"
             AddColumn3.Width = 60
@@ -340,7 +340,7 @@ COMS_not_found:
         Dim filePath As String
 
         'Set openFileDialog1.InitialDirectory to the desired folder to show when the form opens
-        openFD.InitialDirectory = GetSetting("CANbridge config", "Config File", "Last Config File Name", "c:\")
+        openFD.InitialDirectory = Path.GetDirectoryName(GetSetting("CANbridge config", "Config File", "Last Config File Name", "c:\"))
         'Set openFileDialog1.Filter to the desired filter text.
         openFD.Filter = "CFG files (*.cfg)|*.cfg"
         'Set openFileDialog1.FilterIndex to the desired filter.
@@ -394,7 +394,7 @@ COMS_not_found:
         Dim filePath As String
 
         'Set openFileDialog1.InitialDirectory to the desired folder to show when the form opens
-        saveFD.InitialDirectory = GetSetting("CANbridge config", "Config File", "Last Config File Name", "c:\")
+        saveFD.InitialDirectory = Path.GetDirectoryName(GetSetting("CANbridge config", "Config File", "Last Config File Name", "c:\"))
         'Set openFileDialog1.Filter to the desired filter text.
         saveFD.Filter = "CFG files (*.cfg)|*.cfg"
         'Set openFileDialog1.FilterIndex to the desired filter.
@@ -452,8 +452,8 @@ COMS_not_found:
         Do
             ReadFileLineFromDisk = streamReader.ReadLine()
             ' Val reads the leading number of the line, and text with no number reads as 0.
-            ' Anything at 256 or above rejects the file.
-            If Val(ReadFileLineFromDisk) < 256 Then
+            ' A missing line, or anything below 0 or at 256 or above, rejects the file.
+            If ReadFileLineFromDisk IsNot Nothing AndAlso Val(ReadFileLineFromDisk) >= 0 AndAlso Val(ReadFileLineFromDisk) < 256 Then
                 ' Entries are stored as they are read, so a rejected file leaves the entries
                 ' before the bad line already changed and the display not refreshed.
                 profileEE(count, 0) = CByte(Val(ReadFileLineFromDisk))
@@ -468,7 +468,7 @@ COMS_not_found:
         count = 0
         Do
             ReadFileLineFromDisk = streamReader.ReadLine()
-            If Val(ReadFileLineFromDisk) < 256 Then
+            If ReadFileLineFromDisk IsNot Nothing AndAlso Val(ReadFileLineFromDisk) >= 0 AndAlso Val(ReadFileLineFromDisk) < 256 Then
                 ' Same rules as column 0, applied to the second block of 169 lines.
                 profileEE(count, 1) = CByte(Val(ReadFileLineFromDisk))
             Else

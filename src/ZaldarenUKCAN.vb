@@ -195,7 +195,7 @@ Start:  MsgBox("Error opening " & GetSetting("CANbridge config", "Settings", "US
 
         ThisPort = FormMain.SerialPort1
         If ThisPort.IsOpen = True Then
-            ThisPort.Write(TransmitString & vbCr & vbLf)
+            ThisPort.Write(TransmitString)
             CANtxPacketCount = CANtxPacketCount + 1
         End If
         ThisPort = Nothing
@@ -233,7 +233,7 @@ Start:  MsgBox("Error opening " & GetSetting("CANbridge config", "Settings", "US
 
         ThisPort = FormMain.SerialPort1
         If ThisPort.IsOpen = True Then
-            ThisPort.Write(TransmitString & vbCr & vbLf)
+            ThisPort.Write(TransmitString)
             CANtxPacketCount = CANtxPacketCount + 1
         End If
         ThisPort = Nothing

@@ -115,7 +115,7 @@ Module BootLoader
                     End If
                 End If
                 'update progress bar
-                If Int(ProgramPacketCount / PacketTotal * 100) <> LastProgCount Then
+                If PacketTotal > 0 AndAlso Int(ProgramPacketCount / PacketTotal * 100) <> LastProgCount Then
                     FormBL.ProgressBar1.Value = ProgramPacketCount / PacketTotal * 100
                     LastProgCount = Int(ProgramPacketCount / PacketTotal * 100)
                 End If
@@ -137,6 +137,7 @@ Module BootLoader
             FormBL.ButtonCancelDownLoad.Enabled = False
         Else
             MsgBox("No ECOM interface found.", MsgBoxStyle.Critical)
+            InProgramMode = False
             With FormBootLoader
                 .RichTextBoxStatus.Text = ""
                 .LabelSwitchOn.Text = ""
@@ -173,7 +174,7 @@ Module BootLoader
     ''' </summary>
     Private Sub LoadHexFilePackets(ByVal FileName As String)
         Dim FileLine As String
-        Dim PacketLength As Integer, i As Integer
+        Dim PacketLength As Integer, i As Integer, j As Integer
         Dim PacketAddress As Integer = 0
         Dim HighAddressSkipFlag As Boolean = False
 
@@ -217,12 +218,14 @@ Module BootLoader
                             Next
                             ProgDataLength(PacketTotal) = 8
                             PacketTotal += 1
-                            ProgAddress(PacketTotal) = HexToDecimal(Strings.Mid(FileLine, 4, 4)) + 8    'this address is +8 from the packet before
-                            For i = 9 To PacketLength
-                                ProgData(PacketTotal, i - 8) = HexToDecimal(Strings.Mid(FileLine, 8 + i * 2, 2))
+                            For j = 8 To PacketLength - 1 Step 8        'then up to 8 bytes a packet
+                                ProgAddress(PacketTotal) = HexToDecimal(Strings.Mid(FileLine, 4, 4)) + j    'this address is +8 from the packet before
+                                For i = j + 1 To Math.Min(j + 8, PacketLength)
+                                    ProgData(PacketTotal, i - j) = HexToDecimal(Strings.Mid(FileLine, 8 + i * 2, 2))
+                                Next
+                                ProgDataLength(PacketTotal) = Math.Min(8, PacketLength - j)
+                                PacketTotal += 1
                             Next
-                            ProgDataLength(PacketTotal) = PacketLength - 8
-                            PacketTotal += 1
                         End If
                     End If
                 End If

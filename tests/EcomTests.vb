@@ -61,6 +61,22 @@ Public Class EcomTests
         Assert.False(main.GroupBoxUpDownLoad.Enabled)
         Assert.True(main.SettingsToolStripMenuItem.Enabled)
         Assert.True(main.ButtonOpenCOMS.Enabled)
+
+        ' with logging on, the open, a standard frame and the close go to the one log
+        Directory.CreateDirectory("C:/1")
+        CANlogEnable = True
+        Try
+            main.ButtonOpenCOMS.PerformClick()
+            CANtxStandardID = &H123
+            CANtxDataLength = 1
+            TransmitSingleCANMessageStandard()
+            main.ButtoncloseCOMS.PerformClick()
+        Finally
+            CANlogEnable = False
+        End Try
+        Dim log = File.ReadAllLines("C:/1/log.txt")
+        Assert.Equal({"Port opened", "Port Closed"}, {log.First(), log.Last()})
+        Assert.Contains(log, Function(line) line.StartsWith("TX 000001  00000123  01"))
     End Sub
 
     <Fact>
@@ -147,6 +163,16 @@ Public Class EcomTests
         Assert.True(File.ReadAllLines(program).Length < 4)
         Assert.True(bootLoader.ButtondownLoad.Enabled)
         Assert.False(COMstatus)
+    End Sub
+
+    <Fact>
+    Public Sub FirmwareUpdateWithoutAnInterface()
+        Dim bootLoader = StartBootLoader()
+        SelectedECOMserialNumber = 4242
+        bootLoader.ButtondownLoad.PerformClick()
+        Assert.Contains("No ECOM interface found.", Messages)
+        Assert.False(InProgramMode)
+        Assert.True(bootLoader.ButtondownLoad.Enabled)
     End Sub
 
     ''' <summary>Shows the firmware update screen and chooses a small hex file of this test's own.</summary>
