@@ -48,7 +48,7 @@ Partial Class FormMain
         Me.components = New System.ComponentModel.Container()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LoadConfigFromDiskToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CommunicationsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GroupBox19 = New System.Windows.Forms.GroupBox()
@@ -69,7 +69,7 @@ Partial Class FormMain
         Me.TimerCANrx = New System.Windows.Forms.Timer(Me.components)
         Me.TimerDiag = New System.Windows.Forms.Timer(Me.components)
         Me.SaveConfigToDiskToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ExitToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GroupBoxUpDownLoad = New System.Windows.Forms.GroupBox()
         Me.ButtonUpLoadFromCANbridge = New System.Windows.Forms.Button()
         Me.ButtonDownLoadToCANbridge = New System.Windows.Forms.Button()
@@ -620,12 +620,12 @@ Partial Class FormMain
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitToolStripMenuItem, Me.SaveConfigToDiskToolStripMenuItem, Me.ExitToolStripMenuItem1})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LoadConfigFromDiskToolStripMenuItem, Me.SaveConfigToDiskToolStripMenuItem, Me.ExitToolStripMenuItem})
         Me.FileToolStripMenuItem.Text = "File"
         '
-        'ExitToolStripMenuItem
+        'LoadConfigFromDiskToolStripMenuItem
         '
-        Me.ExitToolStripMenuItem.Text = "Load Config From Disk"
+        Me.LoadConfigFromDiskToolStripMenuItem.Text = "Load Config From Disk"
         '
         'SettingsToolStripMenuItem
         '
@@ -738,9 +738,9 @@ Partial Class FormMain
         '
         Me.SaveConfigToDiskToolStripMenuItem.Text = "Save Config To Disk"
         '
-        'ExitToolStripMenuItem1
+        'ExitToolStripMenuItem
         '
-        Me.ExitToolStripMenuItem1.Text = "Exit"
+        Me.ExitToolStripMenuItem.Text = "Exit"
         '
         'GroupBoxUpDownLoad
         '
@@ -3801,7 +3801,7 @@ Partial Class FormMain
 
     Friend WithEvents MenuStrip1 As MenuStrip
     Friend WithEvents FileToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents ExitToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LoadConfigFromDiskToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents SettingsToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents CommunicationsToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents GroupBox19 As GroupBox
@@ -3822,7 +3822,7 @@ Partial Class FormMain
     Friend WithEvents TimerCANrx As Timer
     Friend WithEvents TimerDiag As Timer
     Friend WithEvents SaveConfigToDiskToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents ExitToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents GroupBoxUpDownLoad As GroupBox
     Friend WithEvents ButtonUpLoadFromCANbridge As Button
     Friend WithEvents ButtonDownLoadToCANbridge As Button

@@ -8,7 +8,7 @@ Partial Public Class FormMain
         InitializeComponent()
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FormMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim k As Integer
         Dim num As Integer
 
@@ -332,10 +332,7 @@ COMS_not_found:
         ButtonOpenCOMS.Enabled = True
     End Sub
 
-    ''' <summary>
-    ''' This handler loads a configuration file, whatever the menu item's name.
-    ''' </summary>
-    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub LoadConfigFromDiskToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LoadConfigFromDiskToolStripMenuItem.Click
         Dim openFD As New OpenFileDialog
         Dim filePath As String
 
@@ -365,23 +362,22 @@ COMS_not_found:
     End Sub
 
     Private Sub TimerDiag_Tick(sender As Object, e As EventArgs) Handles TimerDiag.Tick
-        Dim CurrentTime(2) As Long
         Dim i As Integer
 
         'display diag data
-        For i = 0 To 167
+        For i = 0 To EE_PROFILE_LENGTH - 1
             DataGridView1.Rows(i).Cells(1).Value = DecToHex2(profileEE(i, 0))
             DataGridView1.Rows(i).Cells(2).Value = DecToBinary(profileEE(i, 0))
 
         Next i
-        For i = 0 To 167
-            DataGridView1.Rows(168 + i).Cells(1).Value = DecToHex2(profileEE(i, 1))
-            DataGridView1.Rows(168 + i).Cells(2).Value = DecToBinary(profileEE(i, 1))
+        For i = 0 To EE_PROFILE_LENGTH - 1
+            DataGridView1.Rows(EE_PROFILE_LENGTH + i).Cells(1).Value = DecToHex2(profileEE(i, 1))
+            DataGridView1.Rows(EE_PROFILE_LENGTH + i).Cells(2).Value = DecToBinary(profileEE(i, 1))
 
         Next i
     End Sub
 
-    Private Sub ExitToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem1.Click
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         ' Communications are closed before End, because End stops the process without running form
         ' closing events.
         CloseCANcoms()
@@ -410,7 +406,7 @@ COMS_not_found:
 
             Dim fs As StreamWriter
             Dim lineout As String
-            Dim MysteryOutPutNumber As Long
+            Dim ProfileIndex As Long
 
             If filePath Is Nothing Then
             Else
@@ -420,17 +416,17 @@ COMS_not_found:
                 ' The file layout is 169 lines for column 0, entries 0 to 168, then 169 lines for
                 ' column 1, which makes 338 lines in all. LoadConfigFileFromDisk reads the same
                 ' order.
-                For MysteryOutPutNumber = 0 To 168
+                For ProfileIndex = 0 To EE_PROFILE_LENGTH
                     ' Each value is padded to three digits, so 7 is written as "007".
-                    lineout = Format(profileEE(MysteryOutPutNumber, 0), "000") & vbCrLf
+                    lineout = Format(profileEE(ProfileIndex, 0), "000") & vbCrLf
                     fs.Write(lineout)
 
-                Next MysteryOutPutNumber
-                For MysteryOutPutNumber = 0 To 168
-                    lineout = Format(profileEE(MysteryOutPutNumber, 1), "000") & vbCrLf
+                Next ProfileIndex
+                For ProfileIndex = 0 To EE_PROFILE_LENGTH
+                    lineout = Format(profileEE(ProfileIndex, 1), "000") & vbCrLf
                     fs.Write(lineout)
 
-                Next MysteryOutPutNumber
+                Next ProfileIndex
 
                 fs.Close()
 
@@ -463,7 +459,7 @@ COMS_not_found:
                 Exit Sub
             End If
             count += 1
-        Loop Until (count > 168)
+        Loop Until (count > EE_PROFILE_LENGTH)
 
         count = 0
         Do
@@ -477,7 +473,7 @@ COMS_not_found:
                 Exit Sub
             End If
             count += 1
-        Loop Until (count > 168)
+        Loop Until (count > EE_PROFILE_LENGTH)
 
 
         streamReader.Close()

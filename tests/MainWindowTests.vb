@@ -125,7 +125,7 @@ Public Class MainWindowTests
 
         main.CheckBoxCANterm2.Checked = True
         main.TextBox81.Text = ""
-        WithDialogs(file, Sub() main.ExitToolStripMenuItem.PerformClick())
+        WithDialogs(file, Sub() main.LoadConfigFromDiskToolStripMenuItem.PerformClick())
         Assert.False(main.CheckBoxCANterm2.Checked)
         Assert.Equal("17", main.TextBox81.Text)
         Assert.Equal(file, GetSetting("CANbridge config", "Config File", "Last Config File Name", ""))
@@ -133,7 +133,7 @@ Public Class MainWindowTests
         lines(200) = "256"
         IO.File.WriteAllLines(file, lines)
         main.CheckBoxCANterm2.Checked = True
-        WithDialogs(file, Sub() main.ExitToolStripMenuItem.PerformClick())
+        WithDialogs(file, Sub() main.LoadConfigFromDiskToolStripMenuItem.PerformClick())
         Assert.Equal({"Error in CFG file"}, Messages)
         Assert.Equal(1, profileEE(0, 1))
     End Sub
