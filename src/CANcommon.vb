@@ -82,11 +82,11 @@ Module CANcommon
         Dim i As Integer
 
         DownLoadInProgress = True
-        For Bank = 0 To 168
+        For Bank = 0 To EE_PROFILE_LENGTH
             DataBytes(Bank) = profileEE(Bank, 0)
         Next Bank
-        For Bank = 0 To 168
-            DataBytes(Bank + 168) = profileEE(Bank, 1)
+        For Bank = 0 To EE_PROFILE_LENGTH
+            DataBytes(Bank + EE_PROFILE_LENGTH) = profileEE(Bank, 1)
         Next Bank
         ' This gives 49 frames of 7 bytes, 343 bytes in all, which covers the 336 bytes announced
         ' in the size field.

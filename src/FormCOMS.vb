@@ -1,12 +1,8 @@
 Public Class FormCOMS
-    Dim AvailablePorts As Array
     Dim CurrentCOMport As String
     Dim USBbaudRate As String
     Dim CANbaudRate As String
     Dim CANtoUSBpacketLength As String
-    Dim RX As String
-    Dim GotResponse As Boolean
-    Dim RXtimeOut As Boolean
     Private Sub FormCOMS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         DetectECOMdevices()

@@ -1,8 +1,6 @@
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     Private Sub TimerTimeout_Tick(sender As Object, e As EventArgs) Handles TimerTimeout.Tick
 
         ' Stopped first so the timeout is reported once rather than on every tick.

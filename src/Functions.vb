@@ -84,30 +84,30 @@ Module Functions
     End Function
 
     Public Function DecToBinary(DecValue As Long) As String
-        Dim SLValue As String
+        Dim BinaryString As String
 
-        SLValue = ""
+        BinaryString = ""
         Do Until DecValue <= 0
             ' Odd values are made even before halving, so the division by 2 is exact and nothing
             ' is rounded on return to a Long.
             If (DecValue And 1) = 1 Then
-                SLValue = "1" & SLValue
+                BinaryString = "1" & BinaryString
                 DecValue = DecValue - 1
             Else
-                SLValue = "0" & SLValue
+                BinaryString = "0" & BinaryString
             End If
 
             DecValue = DecValue / 2
         Loop
 
         ' The result is at least eight characters, and zero or negative input gives "00000000".
-        If Len(SLValue) < 8 Then
-            Do Until Len(SLValue) >= 8
-                SLValue = "0" & SLValue
+        If Len(BinaryString) < 8 Then
+            Do Until Len(BinaryString) >= 8
+                BinaryString = "0" & BinaryString
             Loop
         End If
 
-        DecToBinary = SLValue
+        DecToBinary = BinaryString
     End Function
 
     Public Function GetVariableFromLine(WholeLine As String) As String

@@ -104,10 +104,10 @@ Start:  MsgBox("Error opening " & GetSetting("CANbridge config", "Settings", "US
     End Sub
 
     Public Sub ResetCOMsZaldarenUK()
-        Dim Temp As Boolean
+        Dim PortChangeFlag As Boolean
 
         'close the CAN com port
-        Temp = COMstatus
+        PortChangeFlag = COMstatus
         CloseCANcoms()
 
         CANrxCheckSumErrors = 0
@@ -121,7 +121,7 @@ Start:  MsgBox("Error opening " & GetSetting("CANbridge config", "Settings", "US
             .TextBoxTXpacketCount.Text = "0"
         End With
 
-        If Temp = True Then OpenCANcoms()
+        If PortChangeFlag = True Then OpenCANcoms()
 
     End Sub
 
@@ -278,17 +278,17 @@ Start:  MsgBox("Error opening " & GetSetting("CANbridge config", "Settings", "US
 
         'Convert the RX string to CAN message variables
 
-        RXarbID = CLng(RXpacket(1))
+        RXarbID = RXpacket(1)
         RXarbID = RXarbID * 256
-        RXarbID = RXarbID + CLng(RXpacket(2))
+        RXarbID = RXarbID + RXpacket(2)
         RXarbID = RXarbID * 256
-        RXarbID = RXarbID + CLng(RXpacket(3))
+        RXarbID = RXarbID + RXpacket(3)
         RXarbID = RXarbID * 256
-        RXarbID = RXarbID + CLng(RXpacket(4))
+        RXarbID = RXarbID + RXpacket(4)
 
         ' The mask clears the low byte before the division, so the result is exact. ID 0x18FEF100
         ' masks to 0x00FEF100 and gives PGN 0xFEF1.
-        rxPGN = (RXarbID And CLng(&H1FFFF00)) / 256
+        rxPGN = (RXarbID And &H1FFFF00) / 256
         rxPriority = RXpacket(1)
         rxSourceAddress = RXpacket(4)
         'Assess if extended or standard
@@ -316,11 +316,11 @@ Start:  MsgBox("Error opening " & GetSetting("CANbridge config", "Settings", "US
 
         rxTimeStamp = RXpacket(4 + 5 + 8)
         rxTimeStamp = rxTimeStamp * 256
-        rxTimeStamp = rxTimeStamp + CLng(RXpacket(5 + 5 + 8))
+        rxTimeStamp = rxTimeStamp + RXpacket(5 + 5 + 8)
         rxTimeStamp = rxTimeStamp * 256
-        rxTimeStamp = rxTimeStamp + CLng(RXpacket(6 + 5 + 8))
+        rxTimeStamp = rxTimeStamp + RXpacket(6 + 5 + 8)
         rxTimeStamp = rxTimeStamp * 256
-        rxTimeStamp = rxTimeStamp + CLng(RXpacket(7 + 5 + 8))
+        rxTimeStamp = rxTimeStamp + RXpacket(7 + 5 + 8)
 
         'Push the ext RX parameters to the FIFO buffer
         CanRXfifoPush()
@@ -413,7 +413,7 @@ Start:  MsgBox("Error opening " & GetSetting("CANbridge config", "Settings", "US
         Dim count As Integer
         Dim TransmitString As String
         Dim LocationByte As Byte
-        Dim tempAndVar As Integer
+        Dim DataLength As Integer
         Dim ThisPort As System.IO.Ports.SerialPort
 
         TransmitString = ":N"
@@ -435,12 +435,12 @@ Start:  MsgBox("Error opening " & GetSetting("CANbridge config", "Settings", "US
         TransmitString = TransmitString & DecToHex2(CANtxDataLength)
 
         'Mask off the DLC from the packet type to extract the DLC only
-        tempAndVar = CANtxDataLength And &HF
-        For count = 1 To tempAndVar
+        DataLength = CANtxDataLength And &HF
+        For count = 1 To DataLength
             TransmitString = TransmitString & DecToHex2(CANtxData(count - 1))
         Next
-        If tempAndVar < 8 Then
-            For count = tempAndVar To 7
+        If DataLength < 8 Then
+            For count = DataLength To 7
                 TransmitString = TransmitString & "xx"
             Next
         End If
